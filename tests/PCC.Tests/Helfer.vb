@@ -36,11 +36,76 @@ Friend Module Helfer
     ''' </summary>
     Public Function Warten(ByVal bedingung As Func(Of Boolean), Optional ByVal sekunden As Double = 5) As Boolean
         Dim ende As Date = Now.AddSeconds(sekunden)
-        Do Until bedingung() OrElse Now > ende
+        Do Until Now > ende
+            If bedingung() Then Return True
             Application.DoEvents()
             Threading.Thread.Sleep(20)
         Loop
-        Return bedingung()
+        Return False
     End Function
 
 End Module
+
+''' <summary>
+''' A serial line made by socat: the program opens the port name, the test reads and writes the
+''' other end (the name followed by ".ende") in the working folder.
+''' </summary>
+Friend Class Leitung
+    Implements IDisposable
+
+    Private ReadOnly socat As Process
+    Private ReadOnly vom_Programm, zum_Programm As FileStream
+    Private ReadOnly zeilen As New Concurrent.BlockingCollection(Of String)
+
+    Public Sub New(Optional ByVal port As String = "COM1")
+        File.Delete(port)
+        File.Delete(port & ".ende")
+        socat = Process.Start(New ProcessStartInfo("socat", "pty,link=" & port & ",raw,echo=0 pty,link=" & port & ".ende,raw,echo=0") With {.UseShellExecute = False})
+        Threading.SpinWait.SpinUntil(Function() File.Exists(port & ".ende"), 5000)
+        vom_Programm = New FileStream(port & ".ende", FileMode.Open, FileAccess.Read, FileShare.ReadWrite, 1)
+        zum_Programm = New FileStream(port & ".ende", FileMode.Open, FileAccess.Write, FileShare.ReadWrite)
+        Dim leser As New Threading.Thread(AddressOf Lesen_bis_Ende) With {.IsBackground = True}
+        leser.Start()
+    End Sub
+
+    Private Sub Lesen_bis_Ende()
+        Dim zeile As New Text.StringBuilder
+        Try
+            Do
+                Dim zeichen As Integer = vom_Programm.ReadByte()
+                If zeichen < 0 Then Exit Do
+                If zeichen = 13 Then zeilen.Add(zeile.ToString) : zeile.Length = 0 Else zeile.Append(ChrW(zeichen))
+            Loop
+        Catch ex As IOException
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The next frame that arrives at this end, or Nothing when none arrives within the seconds.
+    ''' </summary>
+    Public Function Rahmen(Optional ByVal sekunden As Double = 5) As String
+        Dim zeile As String = Nothing
+        Warten(Function() zeilen.TryTake(zeile), sekunden)
+        Return zeile
+    End Function
+
+    Public Sub Schreiben(ByVal zeile As String)
+        Dim bytes() As Byte = Text.Encoding.ASCII.GetBytes(zeile & vbCr)
+        zum_Programm.Write(bytes, 0, bytes.Length)
+        zum_Programm.Flush()
+    End Sub
+
+    ''' <summary>
+    ''' Takes the line away: the program's end fails from then on.
+    ''' </summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If Not socat.HasExited Then socat.Kill() : socat.WaitForExit()
+        For Each datei In {zum_Programm, vom_Programm}
+            Try
+                datei.Close()
+            Catch ex As IOException
+            End Try
+        Next
+    End Sub
+
+End Class

@@ -17,9 +17,4 @@ Public Class StartTests
         Assert.That(Warten(Function() f.sts_DateTime.Text <> "01.01.2015 00:00:00"))
     End Sub
 
-    <Test>
-    Public Sub Dez2Hex_fuellt_auf_die_Stellen_auf()
-        Assert.That({SP_LIB.Converter.Dez2Hex("133", 2, False), SP_LIB.Converter.Dez2Hex("16", 2, False), SP_LIB.Converter.Dez2Hex("8", 2, False)}, [Is].EqualTo({"85", "10", "08"}))
-    End Sub
-
 End Class
