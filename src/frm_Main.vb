@@ -431,7 +431,7 @@ Friend Class frm_Main
 #Region "Info"
 
     Public Sub mnuHilfeAnzeigen_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuHilfeAnzeigen.Click
-
+        cmd_Hilfe.PerformClick()
     End Sub
 
     Private Sub ts_Produktinformationen_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ts_Produktinformationen.Click
@@ -446,7 +446,7 @@ Friend Class frm_Main
     End Sub
 
     Private Sub ts_Hilfe_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ts_Hilfe.Click
-
+        mnuHilfeAnzeigen.PerformClick()
     End Sub
 
 #End Region

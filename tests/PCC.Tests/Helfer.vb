@@ -109,3 +109,53 @@ Friend Class Leitung
     End Sub
 
 End Class
+
+''' <summary>
+''' Answers the topmost modal dialog that the program opens, in turn, from a timer on the UI thread,
+''' and notes their titles. Each answer runs through BeginInvoke, so that a dialog it opens in turn is
+''' answered too.
+''' </summary>
+Friend Class Dialoge
+    Implements IDisposable
+
+    Public ReadOnly Titel As New List(Of String)
+    Private ReadOnly antworten As Queue(Of Action(Of Form))
+    Private ReadOnly gesehen As New List(Of Form)
+    Private WithEvents uhr As New Timer With {.Interval = 100, .Enabled = True}
+
+    Public Sub New(ByVal ParamArray antworten() As Action(Of Form))
+        Me.antworten = New Queue(Of Action(Of Form))(antworten)
+    End Sub
+
+    Private Sub uhr_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles uhr.Tick
+        Dim dialog = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(d) d.Modal AndAlso d.Visible)
+        If dialog Is Nothing OrElse gesehen.Contains(dialog) OrElse antworten.Count = 0 Then Return
+        gesehen.Add(dialog)
+        AddHandler dialog.FormClosed, Sub() gesehen.Remove(dialog)
+        Titel.Add(dialog.Text)
+        Dim antwort = antworten.Dequeue()
+        dialog.BeginInvoke(Sub() antwort(dialog))
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        uhr.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' Closes a message box or dialog with this result.
+    ''' </summary>
+    Public Shared Function Taste(ByVal ergebnis As DialogResult) As Action(Of Form)
+        Return Sub(dialog) dialog.DialogResult = ergebnis
+    End Function
+
+    ''' <summary>
+    ''' Chooses this file in a file dialog.
+    ''' </summary>
+    Public Shared Function Datei(ByVal pfad As String) As Action(Of Form)
+        Return Sub(dialog)
+                   dialog.Controls.OfType(Of ComboBox).Last(Function(c) c.GetType Is GetType(ComboBox)).Text = pfad
+                   CType(dialog.AcceptButton, Button).PerformClick()
+               End Sub
+    End Function
+
+End Class

@@ -8,7 +8,7 @@ Public Class ProzessTests
     End Function
 
     Private Sub Xdotool(ByVal befehle As String)
-        Process.Start("xdotool", "search --sync --onlyvisible --name ""PC Control by"" sleep 1 " & befehle).WaitForExit()
+        Process.Start("xdotool", "search --sync --onlyvisible --name ""PC Control by"" sleep 1 " & befehle).WaitForExit(30000)
     End Sub
 
     <Test>
@@ -22,6 +22,13 @@ Public Class ProzessTests
                 programm.Kill()
             End Try
         End Using
+    End Sub
+
+    <Test>
+    Public Sub Beenden_mit_Ja_beendet_das_Programm()
+        Dim programm = Starten("")
+        Xdotool("windowfocus %1 sleep 0.3 key ctrl+q sleep 1 key Return")
+        Assert.That(programm.WaitForExit(10000))
     End Sub
 
 End Class
