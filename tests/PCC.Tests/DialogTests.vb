@@ -18,11 +18,11 @@ Public Class DialogTests
     End Function
 
     Private Shared Function Namen_im_Fenster(ByVal f As PCC.frm_Main) As String()
-        Return {f.cmdAusgang1.Text, f.cmdAusgang2.Text, f.cmdAusgang3.Text, f.cmdAusgang4.Text, f.cmdAusgang5.Text, f.cmdAusgang6.Text, f.cmdAusgang7.Text, f.cmdAusgang8.Text}
+        Return Ausgaenge(f).Select(Function(k) k.Text).ToArray
     End Function
 
     Private Shared Function Menue(ByVal f As PCC.frm_Main) As String()
-        Return f.mnuAusgänge.DropDownItems.Cast(Of ToolStripItem).Take(8).Select(Function(m) m.Text).ToArray
+        Return Ausgang_Menues(f).Select(Function(m) m.Text).ToArray
     End Function
 
     <Test>

@@ -32,6 +32,17 @@ Friend Module Helfer
     End Sub
 
     ''' <summary>
+    ''' The eight output buttons and their menu entries, in order.
+    ''' </summary>
+    Public Function Ausgaenge(ByVal f As PCC.frm_Main) As Button()
+        Return {f.cmdAusgang1, f.cmdAusgang2, f.cmdAusgang3, f.cmdAusgang4, f.cmdAusgang5, f.cmdAusgang6, f.cmdAusgang7, f.cmdAusgang8}
+    End Function
+
+    Public Function Ausgang_Menues(ByVal f As PCC.frm_Main) As ToolStripMenuItem()
+        Return {f.mnuAusgang1, f.mnuAusgang2, f.mnuAusgang3, f.mnuAusgang4, f.mnuAusgang5, f.mnuAusgang6, f.mnuAusgang7, f.mnuAusgang8}
+    End Function
+
+    ''' <summary>
     ''' Lets the form work until the condition holds or the seconds have passed.
     ''' </summary>
     Public Function Warten(ByVal bedingung As Func(Of Boolean), Optional ByVal sekunden As Double = 5) As Boolean

@@ -25,11 +25,11 @@ Public Class SerielleTests
     End Function
 
     Private Function Knoepfe() As Button()
-        Return {f.cmdAusgang1, f.cmdAusgang2, f.cmdAusgang3, f.cmdAusgang4, f.cmdAusgang5, f.cmdAusgang6, f.cmdAusgang7, f.cmdAusgang8, f.cmd_All_Outputs}
+        Return Ausgaenge(f).Concat({f.cmd_All_Outputs}).ToArray
     End Function
 
     Private Function Menues() As ToolStripMenuItem()
-        Return {f.mnuAusgang1, f.mnuAusgang2, f.mnuAusgang3, f.mnuAusgang4, f.mnuAusgang5, f.mnuAusgang6, f.mnuAusgang7, f.mnuAusgang8, f.mnu_All_Outputs}
+        Return Ausgang_Menues(f).Concat({f.mnu_All_Outputs}).ToArray
     End Function
 
     Private Function Einstellungen() As ComboBox()
@@ -100,7 +100,7 @@ Public Class SerielleTests
 
     <Test>
     Public Sub Der_Timer_zeigt_alle_einzeln_eingeschalteten_Ausgaenge()
-        For Each k In Knoepfe().Take(8)
+        For Each k In Ausgaenge(f)
             k.PerformClick()
         Next
         Assert.That(f.cmd_All_Outputs.BackColor, [Is].EqualTo(Color.Red))
