@@ -28,8 +28,9 @@ Public Class frm_Config
         Else
             Dim txt As String = ("Die Konfigurations-Datei Main.pcc ist nicht vorhanden!")
             MsgBox(txt, MsgBoxStyle.Exclamation, "Fehler")
-            ' The import dialog only fills the text boxes and does not create Main.pcc.
-            cmd_Import.PerformClick()
+            ' The import dialog only fills the text boxes and does not create Main.pcc. The button
+            ' can't be clicked before the dialog shows, so its handler is called directly.
+            cmd_Import_Click(cmd_Import, EventArgs.Empty)
         End If
     End Sub
 
@@ -111,30 +112,30 @@ Public Class frm_Config
     End Sub
 
     Private Sub cmd_OK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd_OK.Click
-        ' Main.pcc is only overwritten here when it already exists; otherwise the names go nowhere
-        ' until the user imports a file.
-        If File.Exists(My.Application.Info.DirectoryPath & "\Main.pcc") Then
-            ' Datei über einen StreamWriter schreiben...
-            Dim datei As New StreamWriter(My.Application.Info.DirectoryPath & "\Main.pcc")
-
-            datei.WriteLine(txt_Ausgang_1.Text)
-            datei.WriteLine(txt_Ausgang_2.Text)
-            datei.WriteLine(txt_Ausgang_3.Text)
-            datei.WriteLine(txt_Ausgang_4.Text)
-            datei.WriteLine(txt_Ausgang_5.Text)
-            datei.WriteLine(txt_Ausgang_6.Text)
-            datei.WriteLine(txt_Ausgang_7.Text)
-            datei.WriteLine(txt_Ausgang_8.Text)
-
-            datei.Close()
-            Application.DoEvents()
-        Else
+        ' With no Main.pcc, a warning and the import dialog come first; then Main.pcc is written,
+        ' or created, with the names in the boxes.
+        If Not File.Exists(My.Application.Info.DirectoryPath & "\Main.pcc") Then
             Dim txt As String = ("Die Konfigurations-Datei Main.pcc ist nicht vorhanden!")
             MsgBox(txt, MsgBoxStyle.Exclamation, "Fehler")
             cmd_Import.PerformClick()
         End If
 
-        ' This runs in both branches, and always after the file has been closed.
+        ' Datei über einen StreamWriter schreiben...
+        Dim datei As New StreamWriter(My.Application.Info.DirectoryPath & "\Main.pcc")
+
+        datei.WriteLine(txt_Ausgang_1.Text)
+        datei.WriteLine(txt_Ausgang_2.Text)
+        datei.WriteLine(txt_Ausgang_3.Text)
+        datei.WriteLine(txt_Ausgang_4.Text)
+        datei.WriteLine(txt_Ausgang_5.Text)
+        datei.WriteLine(txt_Ausgang_6.Text)
+        datei.WriteLine(txt_Ausgang_7.Text)
+        datei.WriteLine(txt_Ausgang_8.Text)
+
+        datei.Close()
+        Application.DoEvents()
+
+        ' This runs after the file has been closed.
         frm_Main.mnuEinstellungenAktualisieren.PerformClick()
         Me.Close()
     End Sub

@@ -733,11 +733,12 @@ Friend Class frm_Main
         sts_DateTime.Text = CStr(System.DateTime.Now)
 
         If SP_COM.COM_PORT_Check() = 1 Then
-            ' This only ever sets the all-outputs button to Lime, and only while the port is open.
-            ' Switching all eight on one by one therefore shows on the all-outputs button at the
-            ' next tick, not at once.
+            ' This only ever sets the all-outputs button to Lime and checks its menu entry, and only
+            ' while the port is open. Switching all eight on one by one therefore shows on the
+            ' all-outputs button at the next tick, not at once.
             If cmdAusgang1.BackColor = Color.Lime And cmdAusgang2.BackColor = Color.Lime And cmdAusgang3.BackColor = Color.Lime And cmdAusgang4.BackColor = Color.Lime And cmdAusgang5.BackColor = Color.Lime And cmdAusgang6.BackColor = Color.Lime And cmdAusgang7.BackColor = Color.Lime And cmdAusgang8.BackColor = Color.Lime Then
                 cmd_All_Outputs.BackColor = Color.Lime ' Alle Ausgänge Eingeschaltet setzen!
+                mnu_All_Outputs.Checked = True
             End If
         End If
     End Sub

@@ -74,7 +74,7 @@ Public Class DialogTests
     End Sub
 
     <Test>
-    Public Sub Ohne_Main_pcc_Warnung_und_Import_beim_Start_und_in_der_Konfiguration()
+    Public Sub Ohne_Main_pcc_Warnung_und_Import_beim_Start_und_in_der_Konfiguration_OK_legt_sie_an()
         Dim datei = Path.Combine(Ordner, "import.pcc")
         File.WriteAllLines(datei, namen)
         Dim f As PCC.frm_Main
@@ -85,17 +85,20 @@ Public Class DialogTests
         Assert.That(Namen_im_Fenster(f), [Is].EqualTo(namen))
         Assert.That(Menue(f), [Is].EqualTo(namen))
         Dim gelesen() As String = Nothing
+        Dim bearbeitet() As String = {"X"}.Concat(namen.Skip(1)).ToArray
         Using d As New Dialoge(Dialoge.Taste(DialogResult.OK), Dialoge.Datei(datei),
                                Sub(c)
                                    gelesen = Boxen(c).Select(Function(b) b.Text).ToArray
+                                   Boxen(c)(0).Text = "X"
                                    CType(c, PCC.frm_Config).cmd_OK.PerformClick()
                                End Sub,
-                               Dialoge.Taste(DialogResult.OK), Dialoge.Taste(DialogResult.Cancel), Dialoge.Taste(DialogResult.OK), Dialoge.Taste(DialogResult.Cancel))
+                               Dialoge.Taste(DialogResult.OK), Dialoge.Taste(DialogResult.Cancel))
             f.mnuProgrammKonfigurieren.PerformClick()
-            Assert.That(d.Titel, [Is].EqualTo({"Fehler", "PC Control Einstellungen Importieren", "Konfiguration PC Control", "Fehler", "PC Control Einstellungen Importieren", "Fehler", "PC Control Einstellungen Importieren"}))
+            Assert.That(d.Titel, [Is].EqualTo({"Fehler", "PC Control Einstellungen Importieren", "Konfiguration PC Control", "Fehler", "PC Control Einstellungen Importieren"}))
         End Using
         Assert.That(gelesen, [Is].EqualTo(namen))
-        Assert.That(File.Exists(Main_pcc), [Is].False)
+        Assert.That(File.ReadAllLines(Main_pcc), [Is].EqualTo(bearbeitet))
+        Assert.That(Namen_im_Fenster(f), [Is].EqualTo(bearbeitet))
     End Sub
 
     <Test>

@@ -123,8 +123,8 @@ End Class
 
 ''' <summary>
 ''' Answers the topmost modal dialog that the program opens, in turn, from a timer on the UI thread,
-''' and notes their titles. Each answer runs through BeginInvoke, so that a dialog it opens in turn is
-''' answered too.
+''' and notes their titles; a dialog past the answers given is cancelled. Each answer runs through
+''' BeginInvoke, so that a dialog it opens in turn is answered too.
 ''' </summary>
 Friend Class Dialoge
     Implements IDisposable
@@ -140,11 +140,11 @@ Friend Class Dialoge
 
     Private Sub uhr_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles uhr.Tick
         Dim dialog = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(d) d.Modal AndAlso d.Visible)
-        If dialog Is Nothing OrElse gesehen.Contains(dialog) OrElse antworten.Count = 0 Then Return
+        If dialog Is Nothing OrElse gesehen.Contains(dialog) Then Return
         gesehen.Add(dialog)
         AddHandler dialog.FormClosed, Sub() gesehen.Remove(dialog)
         Titel.Add(dialog.Text)
-        Dim antwort = antworten.Dequeue()
+        Dim antwort = If(antworten.Count > 0, antworten.Dequeue(), Taste(DialogResult.Cancel))
         dialog.BeginInvoke(Sub() antwort(dialog))
     End Sub
 
