@@ -35,7 +35,7 @@ Friend Class frm_Main
 
 #Region "Diverses"
 
-    Private Sub frm_COM_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+    Private Sub frm_Main_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         ' The designer title "Version {0}.{1:00}" is filled from the assembly version. For
         ' example, version 2.3 becomes "Version 2.03", preceded by product and company name.
         Text = My.Application.Info.ProductName & " by " & My.Application.Info.CompanyName & " " & String.Format(Text, My.Application.Info.Version.Major, My.Application.Info.Version.Minor)
@@ -254,7 +254,7 @@ Friend Class frm_Main
         End If
     End Sub
 
-    Private Sub cmdAusgang4EIN_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdAusgang4.Click
+    Private Sub cmdAusgang4_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdAusgang4.Click
         ' Ausgang 4
         If SP_COM.COM_PORT_Check() = 1 Then ' COM-Port geöffnet
             If cmdAusgang4.BackColor = Color.Red Then ' Ausgang EIN
@@ -274,7 +274,7 @@ Friend Class frm_Main
         End If
     End Sub
 
-    Private Sub cmdAusgang5EIN_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdAusgang5.Click
+    Private Sub cmdAusgang5_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdAusgang5.Click
         ' Ausgang 5
         If SP_COM.COM_PORT_Check() = 1 Then ' COM-Port geöffnet
             If cmdAusgang5.BackColor = Color.Red Then ' Ausgang EIN
@@ -294,7 +294,7 @@ Friend Class frm_Main
         End If
     End Sub
 
-    Private Sub cmdAusgang6EIN_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdAusgang6.Click
+    Private Sub cmdAusgang6_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdAusgang6.Click
         ' Ausgang 6
         If SP_COM.COM_PORT_Check() = 1 Then ' COM-Port geöffnet
             If cmdAusgang6.BackColor = Color.Red Then ' Ausgang EIN
@@ -314,7 +314,7 @@ Friend Class frm_Main
         End If
     End Sub
 
-    Private Sub cmdAusgang7EIN_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdAusgang7.Click
+    Private Sub cmdAusgang7_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdAusgang7.Click
         ' Ausgang 7
         If SP_COM.COM_PORT_Check() = 1 Then ' COM-Port geöffnet
             If cmdAusgang7.BackColor = Color.Red Then ' Ausgang EIN
@@ -334,7 +334,7 @@ Friend Class frm_Main
         End If
     End Sub
 
-    Private Sub cmdAusgang8EIN_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdAusgang8.Click
+    Private Sub cmdAusgang8_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdAusgang8.Click
         ' Ausgang 8
         If SP_COM.COM_PORT_Check() = 1 Then ' COM-Port geöffnet
             If cmdAusgang8.BackColor = Color.Red Then ' Ausgang EIN
@@ -768,7 +768,7 @@ Friend Class frm_Main
     ''' <summary>
     ''' Labels are saved whenever the form closes through the normal close path.
     ''' </summary>
-    Private Sub frm_COM_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub frm_Main_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         Config_Speichern()
     End Sub
 
