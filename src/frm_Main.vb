@@ -81,8 +81,8 @@ Friend Class frm_Main
                 arg = arg.Remove(0, 7)
 
                 Select Case arg
-                    Case CStr(0)
-                    Case CStr(1)
+                    Case "0"
+                    Case "1"
                 End Select
             End If
             If arg.StartsWith("/COM=") Then 'Schnittstelle anpassen
@@ -210,7 +210,7 @@ Friend Class frm_Main
             ' The full mask of all eight outputs is sent on every click, not just the changed
             ' output, so the module always receives the whole state. Only the address, the port
             ' index and the mask vary between frames; all other fields are fixed.
-            SP_COM.SP_PROT_V4_MC_CMD_Send("S", String.Format("{0}", SP_LIB.Converter.Dez2Hex(cbo_Adresse.Text, 2, False)), "00", "DD", String.Format("{0}", SP_LIB.Converter.Dez2Hex(CStr(byt_Port), 2, False)), "00", "00", String.Format("{0}", SP_LIB.Converter.Dez2Hex(CStr(byt_J), 2, False)), "00", "00", "00", "00", "00")
+            SP_COM.SP_PROT_V4_MC_CMD_Send("S", SP_LIB.Converter.Dez2Hex(cbo_Adresse.Text, 2, False), "00", "DD", SP_LIB.Converter.Dez2Hex(CStr(byt_Port), 2, False), "00", "00", SP_LIB.Converter.Dez2Hex(CStr(byt_J), 2, False), "00", "00", "00", "00", "00")
         End If
     End Sub
 
@@ -230,7 +230,7 @@ Friend Class frm_Main
                 cmd_All_Outputs.BackColor = Color.Red
                 mnu_All_Outputs.Checked = False
             End If
-            SP_COM.SP_PROT_V4_MC_CMD_Send("S", String.Format("{0}", SP_LIB.Converter.Dez2Hex(cbo_Adresse.Text, 2, False)), "00", "DD", String.Format("{0}", SP_LIB.Converter.Dez2Hex(CStr(byt_Port), 2, False)), "00", "00", String.Format("{0}", SP_LIB.Converter.Dez2Hex(CStr(byt_J), 2, False)), "00", "00", "00", "00", "00")
+            SP_COM.SP_PROT_V4_MC_CMD_Send("S", SP_LIB.Converter.Dez2Hex(cbo_Adresse.Text, 2, False), "00", "DD", SP_LIB.Converter.Dez2Hex(CStr(byt_Port), 2, False), "00", "00", SP_LIB.Converter.Dez2Hex(CStr(byt_J), 2, False), "00", "00", "00", "00", "00")
         End If
     End Sub
 
@@ -250,7 +250,7 @@ Friend Class frm_Main
                 cmd_All_Outputs.BackColor = Color.Red
                 mnu_All_Outputs.Checked = False
             End If
-            SP_COM.SP_PROT_V4_MC_CMD_Send("S", String.Format("{0}", SP_LIB.Converter.Dez2Hex(cbo_Adresse.Text, 2, False)), "00", "DD", String.Format("{0}", SP_LIB.Converter.Dez2Hex(CStr(byt_Port), 2, False)), "00", "00", String.Format("{0}", SP_LIB.Converter.Dez2Hex(CStr(byt_J), 2, False)), "00", "00", "00", "00", "00")
+            SP_COM.SP_PROT_V4_MC_CMD_Send("S", SP_LIB.Converter.Dez2Hex(cbo_Adresse.Text, 2, False), "00", "DD", SP_LIB.Converter.Dez2Hex(CStr(byt_Port), 2, False), "00", "00", SP_LIB.Converter.Dez2Hex(CStr(byt_J), 2, False), "00", "00", "00", "00", "00")
         End If
     End Sub
 
@@ -270,7 +270,7 @@ Friend Class frm_Main
                 cmd_All_Outputs.BackColor = Color.Red
                 mnu_All_Outputs.Checked = False
             End If
-            SP_COM.SP_PROT_V4_MC_CMD_Send("S", String.Format("{0}", SP_LIB.Converter.Dez2Hex(cbo_Adresse.Text, 2, False)), "00", "DD", String.Format("{0}", SP_LIB.Converter.Dez2Hex(CStr(byt_Port), 2, False)), "00", "00", String.Format("{0}", SP_LIB.Converter.Dez2Hex(CStr(byt_J), 2, False)), "00", "00", "00", "00", "00")
+            SP_COM.SP_PROT_V4_MC_CMD_Send("S", SP_LIB.Converter.Dez2Hex(cbo_Adresse.Text, 2, False), "00", "DD", SP_LIB.Converter.Dez2Hex(CStr(byt_Port), 2, False), "00", "00", SP_LIB.Converter.Dez2Hex(CStr(byt_J), 2, False), "00", "00", "00", "00", "00")
         End If
     End Sub
 
@@ -290,7 +290,7 @@ Friend Class frm_Main
                 cmd_All_Outputs.BackColor = Color.Red
                 mnu_All_Outputs.Checked = False
             End If
-            SP_COM.SP_PROT_V4_MC_CMD_Send("S", String.Format("{0}", SP_LIB.Converter.Dez2Hex(cbo_Adresse.Text, 2, False)), "00", "DD", String.Format("{0}", SP_LIB.Converter.Dez2Hex(CStr(byt_Port), 2, False)), "00", "00", String.Format("{0}", SP_LIB.Converter.Dez2Hex(CStr(byt_J), 2, False)), "00", "00", "00", "00", "00")
+            SP_COM.SP_PROT_V4_MC_CMD_Send("S", SP_LIB.Converter.Dez2Hex(cbo_Adresse.Text, 2, False), "00", "DD", SP_LIB.Converter.Dez2Hex(CStr(byt_Port), 2, False), "00", "00", SP_LIB.Converter.Dez2Hex(CStr(byt_J), 2, False), "00", "00", "00", "00", "00")
         End If
     End Sub
 
@@ -310,7 +310,7 @@ Friend Class frm_Main
                 cmd_All_Outputs.BackColor = Color.Red
                 mnu_All_Outputs.Checked = False
             End If
-            SP_COM.SP_PROT_V4_MC_CMD_Send("S", String.Format("{0}", SP_LIB.Converter.Dez2Hex(cbo_Adresse.Text, 2, False)), "00", "DD", String.Format("{0}", SP_LIB.Converter.Dez2Hex(CStr(byt_Port), 2, False)), "00", "00", String.Format("{0}", SP_LIB.Converter.Dez2Hex(CStr(byt_J), 2, False)), "00", "00", "00", "00", "00")
+            SP_COM.SP_PROT_V4_MC_CMD_Send("S", SP_LIB.Converter.Dez2Hex(cbo_Adresse.Text, 2, False), "00", "DD", SP_LIB.Converter.Dez2Hex(CStr(byt_Port), 2, False), "00", "00", SP_LIB.Converter.Dez2Hex(CStr(byt_J), 2, False), "00", "00", "00", "00", "00")
         End If
     End Sub
 
@@ -330,7 +330,7 @@ Friend Class frm_Main
                 cmd_All_Outputs.BackColor = Color.Red
                 mnu_All_Outputs.Checked = False
             End If
-            SP_COM.SP_PROT_V4_MC_CMD_Send("S", String.Format("{0}", SP_LIB.Converter.Dez2Hex(cbo_Adresse.Text, 2, False)), "00", "DD", String.Format("{0}", SP_LIB.Converter.Dez2Hex(CStr(byt_Port), 2, False)), "00", "00", String.Format("{0}", SP_LIB.Converter.Dez2Hex(CStr(byt_J), 2, False)), "00", "00", "00", "00", "00")
+            SP_COM.SP_PROT_V4_MC_CMD_Send("S", SP_LIB.Converter.Dez2Hex(cbo_Adresse.Text, 2, False), "00", "DD", SP_LIB.Converter.Dez2Hex(CStr(byt_Port), 2, False), "00", "00", SP_LIB.Converter.Dez2Hex(CStr(byt_J), 2, False), "00", "00", "00", "00", "00")
         End If
     End Sub
 
@@ -350,7 +350,7 @@ Friend Class frm_Main
                 cmd_All_Outputs.BackColor = Color.Red
                 mnu_All_Outputs.Checked = False
             End If
-            SP_COM.SP_PROT_V4_MC_CMD_Send("S", String.Format("{0}", SP_LIB.Converter.Dez2Hex(cbo_Adresse.Text, 2, False)), "00", "DD", String.Format("{0}", SP_LIB.Converter.Dez2Hex(CStr(byt_Port), 2, False)), "00", "00", String.Format("{0}", SP_LIB.Converter.Dez2Hex(CStr(byt_J), 2, False)), "00", "00", "00", "00", "00")
+            SP_COM.SP_PROT_V4_MC_CMD_Send("S", SP_LIB.Converter.Dez2Hex(cbo_Adresse.Text, 2, False), "00", "DD", SP_LIB.Converter.Dez2Hex(CStr(byt_Port), 2, False), "00", "00", SP_LIB.Converter.Dez2Hex(CStr(byt_J), 2, False), "00", "00", "00", "00", "00")
         End If
     End Sub
 
@@ -421,7 +421,7 @@ Friend Class frm_Main
                 mnuAusgang8.Checked = False
             End If
             ' The mask sent is 255 when switching all outputs on and 0 when switching them off.
-            SP_COM.SP_PROT_V4_MC_CMD_Send("S", String.Format("{0}", SP_LIB.Converter.Dez2Hex(cbo_Adresse.Text, 2, False)), "00", "DD", String.Format("{0}", SP_LIB.Converter.Dez2Hex(CStr(byt_Port), 2, False)), "00", "00", String.Format("{0}", SP_LIB.Converter.Dez2Hex(CStr(byt_J), 2, False)), "00", "00", "00", "00", "00")
+            SP_COM.SP_PROT_V4_MC_CMD_Send("S", SP_LIB.Converter.Dez2Hex(cbo_Adresse.Text, 2, False), "00", "DD", SP_LIB.Converter.Dez2Hex(CStr(byt_Port), 2, False), "00", "00", SP_LIB.Converter.Dez2Hex(CStr(byt_J), 2, False), "00", "00", "00", "00", "00")
         End If
     End Sub
 #End Region
