@@ -26,8 +26,7 @@ Public Class frm_Config
             txt_Ausgang_8.Text = datei.ReadLine
             datei.Close()
         Else
-            Dim txt As String = ("Die Konfigurations-Datei Main.pcc ist nicht vorhanden!")
-            MsgBox(txt, MsgBoxStyle.Exclamation, "Fehler")
+            MsgBox("Die Konfigurations-Datei Main.pcc ist nicht vorhanden!", MsgBoxStyle.Exclamation, "Fehler")
             ' The import dialog only fills the text boxes and does not create Main.pcc. The button
             ' can't be clicked before the dialog shows, so its handler is called directly.
             cmd_Import_Click(cmd_Import, EventArgs.Empty)
@@ -115,8 +114,7 @@ Public Class frm_Config
         ' With no Main.pcc, a warning and the import dialog come first; then Main.pcc is written,
         ' or created, with the names in the boxes.
         If Not File.Exists(My.Application.Info.DirectoryPath & "\Main.pcc") Then
-            Dim txt As String = ("Die Konfigurations-Datei Main.pcc ist nicht vorhanden!")
-            MsgBox(txt, MsgBoxStyle.Exclamation, "Fehler")
+            MsgBox("Die Konfigurations-Datei Main.pcc ist nicht vorhanden!", MsgBoxStyle.Exclamation, "Fehler")
             cmd_Import.PerformClick()
         End If
 

@@ -560,8 +560,7 @@ Friend Class frm_Main
             mnuAusgang8.Text = cmdAusgang8.Text
             str_Reader.Close()
         Else
-            Dim str_Message As String = "Die Konfigurations-Datei Main.pcc ist nicht vorhanden!"
-            MsgBox(str_Message, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "Fehler")
+            MsgBox("Die Konfigurations-Datei Main.pcc ist nicht vorhanden!", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "Fehler")
             Using dlg As New OpenFileDialog
                 ' Dialog konfigurieren
                 With dlg
@@ -570,7 +569,6 @@ Friend Class frm_Main
                     .InitialDirectory = My.Application.Info.DirectoryPath
 
                     ' Dialog anzeigen
-                    .InitialDirectory = My.Application.Info.DirectoryPath
                     If .ShowDialog = DialogResult.OK Then
                         Dim stream_reader As New System.IO.StreamReader(.OpenFile)
                         cmdAusgang1.Text = stream_reader.ReadLine
